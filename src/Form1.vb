@@ -28,8 +28,8 @@ Public Class Form1
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles apply.Click
         On Error Resume Next
         ' Values are written as strings, matching how Form1_Load reads them back.
-        My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconSpacing", horspace.Value, Microsoft.Win32.RegistryValueKind.String)
-        My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconVerticalSpacing", verspace.Value, Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconSpacing", CStr(horspace.Value), Microsoft.Win32.RegistryValueKind.String)
+        My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconVerticalSpacing", CStr(verspace.Value), Microsoft.Win32.RegistryValueKind.String)
         MsgBox("A restart is required to see the effects.", MsgBoxStyle.Exclamation)
     End Sub
 
