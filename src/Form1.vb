@@ -42,11 +42,11 @@ Public Class Form1
 
     Private Sub horTextBox1_TextChanged(sender As Object, e As EventArgs) Handles horTextBox1.TextChanged
         On Error Resume Next
-        horspace.Value = Convert.ToInt32(horTextBox1.Value)
+        horspace.Value = Convert.ToInt32(horTextBox1.Text)
     End Sub
 
     Private Sub verTextBox2_TextChanged(sender As Object, e As EventArgs) Handles verTextBox2.TextChanged
         On Error Resume Next
-        verspace.Value = Convert.ToInt32(verTextBox2.Value)
+        verspace.Value = Convert.ToInt32(verTextBox2.Text)
     End Sub
 End Class
