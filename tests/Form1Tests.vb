@@ -66,9 +66,14 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ApplyStoresBothSlidersAsStrings()
+        Metrics.SetValue("IconSpacing", "70")
+        Metrics.SetValue("IconVerticalSpacing", "-1125")
         Using form = Open()
             CType(form.Controls("horspace"), TrackBar).Value = 40
-            CType(form.Controls("verspace"), TrackBar).Value = 260
+            ' A stored value that the slider could not show stays until the user sets that slider.
+            Assert.True(ClickAndCloseMessage(form.Controls("apply")))
+            Assert.Equal("-1125", Metrics.GetValue("IconVerticalSpacing"))
+            form.Controls("verTextBox2").Text = "260"
             Assert.True(ClickAndCloseMessage(form.Controls("apply")))
         End Using
         Assert.Equal("40", Metrics.GetValue("IconSpacing"))
