@@ -18,7 +18,7 @@ Public Class Form1
         verTextBox2.Text = verspace.Value
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles LinkLabel1.Click
+    Private Sub LinkLabel1_Click(sender As Object, e As EventArgs) Handles LinkLabel1.Click
         Process.Start("http://www.toolsite.example")
     End Sub
 
@@ -31,7 +31,7 @@ Public Class Form1
         verTextBox2.Value = verspace.Value
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles apply.Click
+    Private Sub apply_Click(sender As Object, e As EventArgs) Handles apply.Click
         On Error Resume Next
         ' Values are written as strings, matching how Form1_Load reads them back.
         If Not horKept Then My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconSpacing", CStr(horspace.Value), Microsoft.Win32.RegistryValueKind.String)
@@ -39,7 +39,7 @@ Public Class Form1
         MsgBox("A restart is required to see the effects.", MsgBoxStyle.Exclamation)
     End Sub
 
-    Private Sub Button1_Click_2(sender As Object, e As EventArgs) Handles button1.Click
+    Private Sub button1_Click(sender As Object, e As EventArgs) Handles button1.Click
         ' Restore writes 100 in both directions, not the 25 used when reading a missing value.
         My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconSpacing", "100", Microsoft.Win32.RegistryValueKind.String)
         My.Computer.Registry.CurrentUser.OpenSubKey("Control Panel", True).OpenSubKey("Desktop", True).OpenSubKey("WindowMetrics", True).SetValue("IconVerticalSpacing", "100", Microsoft.Win32.RegistryValueKind.String)
